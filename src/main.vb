@@ -23,7 +23,7 @@ Public Class main
         urlBar.Text = WebBrowser1.Url.AbsoluteUri
     End Sub
 
-    Private Sub Go_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Go.Click
+    Private Sub Go_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         WebBrowser1.Navigate(urlBar.Text)
         urlBar.Text = WebBrowser1.Url.AbsoluteUri
     End Sub
