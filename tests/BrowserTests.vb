@@ -106,16 +106,18 @@ Public Class BrowserTests
     End Sub
 
     <Fact>
-    Public Sub DownloadSavesTheFileAndHandsItToTheSystem()
+    Public Sub DownloadSavesTheFileAndOpensIt()
         OnUiThread(Sub()
                        Dim form As main = OpenMain()
                        Dim name As String = Guid.NewGuid().ToString() & ".dat"
+                       Dim saved As String = Path.Combine(Path.GetTempPath(), name)
+                       ' Mono opens only an executable file: the saved file keeps the mode of the one made here,
+                       ' and the served one is a script that leaves a mark when it runs.
+                       File.WriteAllText(saved, "")
+                       Process.Start("chmod", "+x " & saved).WaitForExit()
                        form.urlBar.Text = "www.example.com/" & name
                        Press(form.urlBar, Keys.Enter)
-                       ' Mono's Process.Start can't open a data file: its refusal shows main's handler had the path.
-                       Assert.True(WaitFor(Function() Faults.Count = 1))
-                       Assert.Contains("WebBrowser1_DownloadBegin", Assert.IsType(Of ComponentModel.Win32Exception)(Faults(0)).StackTrace)
-                       Assert.Equal("DATA", File.ReadAllText(Path.Combine(Path.GetTempPath(), name)))
+                       Assert.True(WaitFor(Function() File.Exists(saved & ".opened")))
                        Assert.Equal("http://www.google.it/ | TELVOVIO Web Surfer", form.Text)
                    End Sub)
     End Sub

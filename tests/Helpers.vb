@@ -1,6 +1,6 @@
 ''' <summary>A web server on 127.0.0.1 that answers every address through the proxy: a page whose title is the
-''' address asked for, with a link and a link to a new window; 404 for an address with "missing"; a data file for
-''' one ending in ".dat"; an answer two seconds late for one with "slow".</summary>
+''' address asked for, with a link and a link to a new window; 404 for an address with "missing"; a script that
+''' marks that it ran for one ending in ".dat"; an answer two seconds late for one with "slow".</summary>
 Friend Class PageServer
     Private ReadOnly listener As New TcpListener(IPAddress.Loopback, 0)
     Private ReadOnly asked As New List(Of String)
@@ -37,7 +37,7 @@ Friend Class PageServer
             Dim type As String = "text/html"
             Dim body As String = "<html><head><title>" & address & "</title></head><body><a href=""/next"">next</a> " &
                 "<a href=""/pop"" target=""_blank"">pop</a></body></html>"
-            If address.EndsWith(".dat") Then type = "application/octet-stream" : body = "DATA"
+            If address.EndsWith(".dat") Then type = "application/octet-stream" : body = "#!/bin/sh" & vbLf & "touch ""$0.opened"""
             If address.Contains("slow") Then Thread.Sleep(2000)
             Dim bytes As Byte() = Text.Encoding.UTF8.GetBytes("HTTP/1.0 " & status & vbCrLf & "Content-Type: " & type &
                 vbCrLf & "Connection: close" & vbCrLf & vbCrLf & body)
@@ -48,7 +48,6 @@ End Class
 
 Friend Module Ui
     Friend ReadOnly Server As New PageServer()
-    Friend ReadOnly Faults As New List(Of Exception)
 
     Private ReadOnly tests As New Concurrent.BlockingCollection(Of Action)
 
@@ -59,7 +58,6 @@ Friend Module Ui
         Dim failure As Exception = Nothing
         Using done As New ManualResetEventSlim()
             tests.Add(Sub()
-                          Faults.Clear()
                           Try
                               test()
                           Catch ex As Exception
@@ -78,7 +76,6 @@ Friend Module Ui
 
     Private Function StartUiThread() As Thread
         Dim ui As New Thread(Sub()
-                                 AddHandler Application.ThreadException, Sub(s, e) Faults.Add(e.Exception)
                                  For Each test As Action In tests.GetConsumingEnumerable()
                                      test()
                                  Next

@@ -64,22 +64,14 @@ Public Class WebKitBrowser
         fetch.DownloadDataAsync(Url)
     End Sub
 
-    ''' <summary>Runs on the UI thread, through the synchronization context that the control installed.
-    ''' What a handler throws goes to Application.ThreadException, as in a Windows Forms event.</summary>
+    ''' <summary>Runs on the UI thread, through the synchronization context that the control installed.</summary>
     Private Sub Fetched(ByVal sender As Object, ByVal e As DownloadDataCompletedEventArgs)
         If sender IsNot fetch Then Return
         fetch = Nothing
-        Try
-            Completed(CType(sender, WebClient).ResponseHeaders, e)
-        Catch ex As Exception
-            Application.OnThreadException(ex)
-        End Try
-    End Sub
-
-    Private Sub Completed(ByVal headers As WebHeaderCollection, ByVal e As DownloadDataCompletedEventArgs)
         If e.Error IsNot Nothing Then
             ShowPage("", e.Error.Message)
         Else
+            Dim headers As WebHeaderCollection = CType(sender, WebClient).ResponseHeaders
             Dim type As String = If(headers("Content-Type"), "text/html")
             Dim disposition As String = If(headers("Content-Disposition"), "")
             If disposition.StartsWith("attachment") OrElse Not type.StartsWith("text/") Then
