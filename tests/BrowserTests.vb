@@ -26,7 +26,7 @@ Public Class BrowserTests
     Public Sub EnterInAddressBarLoadsTheAddress()
         OnUiThread(Sub()
                        Dim form As main = OpenMain()
-                       form.urlBar.Text = "http://www.example.com/typed"
+                       form.urlBar.Text = "www.example.com/typed"
                        Press(form.urlBar, Keys.Enter)
                        Assert.True(Loaded(form, "http://www.example.com/typed"))
                    End Sub)

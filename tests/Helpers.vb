@@ -27,21 +27,26 @@ Friend Class PageServer
 
     Private Sub Answer(ByVal client As TcpClient)
         Using client
-            Dim reader As New StreamReader(client.GetStream())
-            Dim address As String = reader.ReadLine().Split(" "c)(1)
-            Do Until reader.ReadLine() = "" : Loop
-            SyncLock asked
-                asked.Add(address)
-            End SyncLock
-            Dim status As String = If(address.Contains("missing"), "404 Not Found", "200 OK")
-            Dim type As String = "text/html"
-            Dim body As String = "<html><head><title>" & address & "</title></head><body><a href=""/next"">next</a> " &
-                "<a href=""/pop"" target=""_blank"">pop</a></body></html>"
-            If address.EndsWith(".dat") Then type = "application/octet-stream" : body = "#!/bin/sh" & vbLf & "touch ""$0.opened"""
-            If address.Contains("slow") Then Thread.Sleep(2000)
-            Dim bytes As Byte() = Text.Encoding.UTF8.GetBytes("HTTP/1.0 " & status & vbCrLf & "Content-Type: " & type &
-                vbCrLf & "Connection: close" & vbCrLf & vbCrLf & body)
-            client.GetStream().Write(bytes, 0, bytes.Length)
+            Try
+                Dim reader As New StreamReader(client.GetStream())
+                Dim address As String = reader.ReadLine()?.Split(" "c)(1)
+                If address Is Nothing Then Return
+                Do Until reader.ReadLine() = "" : Loop
+                SyncLock asked
+                    asked.Add(address)
+                End SyncLock
+                Dim status As String = If(address.Contains("missing"), "404 Not Found", "200 OK")
+                Dim type As String = "text/html"
+                Dim body As String = "<html><head><title>" & address & "</title></head><body><a href=""/next"">next</a> " &
+                    "<a href=""/pop"" target=""_blank"">pop</a></body></html>"
+                If address.EndsWith(".dat") Then type = "application/octet-stream" : body = "#!/bin/sh" & vbLf & "touch ""$0.opened"""
+                If address.Contains("slow") Then Thread.Sleep(2000)
+                Dim bytes As Byte() = Text.Encoding.UTF8.GetBytes("HTTP/1.0 " & status & vbCrLf & "Content-Type: " & type &
+                    vbCrLf & "Connection: close" & vbCrLf & vbCrLf & body)
+                client.GetStream().Write(bytes, 0, bytes.Length)
+            Catch ex As IOException
+                ' The browser cancelled the fetch and closed the connection.
+            End Try
         End Using
     End Sub
 End Class

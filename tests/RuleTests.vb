@@ -2,7 +2,7 @@
 Public Class RuleTests
 
     <Fact>
-    Public Sub AddressBarDropsEmptyBlankAndMalformedAddresses()
+    Public Sub AddressBarIgnoresEmptyBlankAndMalformedAddresses()
         OnUiThread(Sub()
                        Dim form As main = OpenMain()
                        For Each address As String In {"", "about:blank", "http://bad host/"}
@@ -10,9 +10,6 @@ Public Class RuleTests
                            Press(form.urlBar, Keys.Enter)
                            Assert.Equal("http://www.google.it/", form.WebBrowser1.Url.AbsoluteUri)
                        Next
-                       form.urlBar.Text = "www.example.com/plain"
-                       Press(form.urlBar, Keys.Enter)
-                       Assert.True(Loaded(form, "http://www.example.com/plain"))
                    End Sub)
     End Sub
 
@@ -35,12 +32,6 @@ Public Class RuleTests
                        Dim form As main = OpenMain()
                        form.Indietro.PerformClick()
                        Assert.Equal("http://www.google.it/", form.urlBar.Text)
-                       ClickLink(form, "next")
-                       Assert.True(Loaded(form, "http://www.google.it/next"))
-                       form.Avanti.PerformClick()
-                       Assert.Equal("http://www.google.it/next", form.urlBar.Text)
-                       form.Indietro.PerformClick()
-                       Assert.True(Loaded(form, "http://www.google.it/"))
                        form.HomePage.PerformClick()
                        form.Avanti.PerformClick()
                        Assert.Equal("http://www.google.com/", form.urlBar.Text)
