@@ -12,7 +12,7 @@ Public Class WebKitBrowser
     Private ReadOnly history As New List(Of Uri)
     Private index As Integer = -1
     Private fetch As WebClient
-    Private ReadOnly view As New LinkLabel With {.Dock = DockStyle.Fill}
+    Private ReadOnly view As New LinkLabel With {.Dock = DockStyle.Fill, .UseMnemonic = False}
 
     Public Sub New()
         Controls.Add(view)
