@@ -48,7 +48,9 @@ Public Class main
 
         'Event che cattura l'inizio di un Download
 
-        Process.Start(e.Download.FilePath.ToString())
+        If MessageBox.Show("Open " & e.Download.FilePath & "?", "Download", MessageBoxButtons.YesNo) = DialogResult.Yes Then
+            Process.Start(e.Download.FilePath.ToString())
+        End If
 
     End Sub
     Private Sub goButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Go.Click

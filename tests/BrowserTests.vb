@@ -106,7 +106,7 @@ Public Class BrowserTests
     End Sub
 
     <Fact>
-    Public Sub DownloadSavesTheFileAndOpensIt()
+    Public Sub DownloadSavesTheFileAndOpensItOnlyWhenTheUserSaysYes()
         OnUiThread(Sub()
                        Dim form As main = OpenMain()
                        Dim name As String = Guid.NewGuid().ToString() & ".dat"
@@ -115,9 +115,13 @@ Public Class BrowserTests
                        ' and the served one is a script that leaves a mark when it runs.
                        File.WriteAllText(saved, "")
                        Process.Start("chmod", "+x " & saved).WaitForExit()
-                       form.urlBar.Text = "www.example.com/" & name
-                       Press(form.urlBar, Keys.Enter)
-                       Assert.True(WaitFor(Function() File.Exists(saved & ".opened")))
+                       For Each answer As DialogResult In {DialogResult.No, DialogResult.Yes}
+                           Dim asking As Windows.Forms.Timer = AnswerMessageBox(answer)
+                           form.urlBar.Text = "www.example.com/" & name
+                           Press(form.urlBar, Keys.Enter)
+                           Assert.True(WaitFor(Function() Not asking.Enabled))
+                           Assert.Equal(answer = DialogResult.Yes, WaitFor(Function() File.Exists(saved & ".opened"), 2))
+                       Next
                        Assert.Equal("http://www.google.it/ | TELVOVIO Web Surfer", form.Text)
                    End Sub)
     End Sub

@@ -119,6 +119,19 @@ Friend Module Ui
             Invoke(box, {New KeyEventArgs(key)})
     End Sub
 
+    ''' <summary>Answers the next message box with this button once it shows; the timer stops then.</summary>
+    Function AnswerMessageBox(ByVal answer As DialogResult) As Windows.Forms.Timer
+        Dim timer As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal)
+                                   If box Is Nothing Then Return
+                                   timer.Stop()
+                                   box.DialogResult = answer
+                               End Sub
+        timer.Start()
+        Return timer
+    End Function
+
     ''' <summary>Clicks the shown page's link that has this text.</summary>
     Sub ClickLink(ByVal form As main, ByVal text As String)
         Dim page As LinkLabel = form.WebBrowser1.Controls.OfType(Of LinkLabel)().Single()
