@@ -102,7 +102,7 @@ Public Class main
         Else
             Dim searchQuery As String = Me.GoogleBox.Text
 
-            searchQuery = searchQuery.Replace(" ", "+")
+            searchQuery = System.Net.WebUtility.UrlEncode(searchQuery)
 
             Me.WebBrowser1.Navigate("http://www.google.com/search?hl=en&q=" + searchQuery)
             urlBar.Text = WebBrowser1.Url.AbsoluteUri
@@ -113,7 +113,7 @@ Public Class main
     Private Sub GoogleBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GoogleBox.KeyDown              'inserendo keyword googlebox tasto Invio effettua la ricerca
         If e.KeyCode = Keys.Enter Then
             Dim searchQuery As String = Me.GoogleBox.Text
-            searchQuery = searchQuery.Replace(" ", "+")
+            searchQuery = System.Net.WebUtility.UrlEncode(searchQuery)
             Me.WebBrowser1.Navigate("http://www.google.com/search?hl=en&q=" + searchQuery)
 
         End If
