@@ -61,7 +61,7 @@ Public Class main
     Private Sub Navigate(ByVal address As String)
         'Verifica se la stringa è valida.
 
-        If [String].IsNullOrEmpty(address) Then
+        If String.IsNullOrEmpty(address) Then
             Return
         End If
         If address.Equals("about:blank") Then
@@ -73,7 +73,7 @@ Public Class main
         End If
         Try
             'Naviga verso la pagina richiesta
-            WebBrowser1.Navigate(New [String](address))
+            WebBrowser1.Navigate(address)
         Catch ex As System.UriFormatException
             Return
         End Try
