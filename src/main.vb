@@ -49,7 +49,7 @@ Public Class main
         'Event che cattura l'inizio di un Download
 
         If MessageBox.Show("Open " & e.Download.FilePath & "?", "Download", MessageBoxButtons.YesNo) = DialogResult.Yes Then
-            Process.Start(e.Download.FilePath.ToString())
+            Process.Start(e.Download.FilePath)
         End If
 
     End Sub
