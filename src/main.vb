@@ -28,7 +28,7 @@ Public Class main
         urlBar.Text = WebBrowser1.Url.AbsoluteUri
     End Sub
 
-    Private Sub toolStripTextBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles urlBar.KeyDown    'inserendo indirizzo tasto Invio l'URL viene caricato non uso piu il Go.
+    Private Sub urlBar_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles urlBar.KeyDown    'inserendo indirizzo tasto Invio l'URL viene caricato non uso piu il Go.
         If e.KeyCode = Keys.Enter Then
             Navigate(urlBar.Text)
         End If
